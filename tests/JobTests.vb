@@ -8,12 +8,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub ColourPickerSendsTheChosenColour()
-        For Each pick As Action In {Sub() Click(Form1.PictureBox1), Sub() Form1.COLORPICKERToolStripMenuItem.PerformClick()}
-            OnUi(Sub() Form1.colordialog.Color = Color.FromArgb(255, 128, 0))
-            Assert.Equal("9255,128,0", Lamp(Sub() Answer(pick, "OK"), 10).Sent)
-            Assert.Equal("", Lamp(Sub() Answer(pick, "Cancel")).Sent)
-        Next
+    Public Sub LampOnSendsRedAfterItsMessage()
+        Dim message As String = Nothing
+        Dim pressed = Lamp(Sub() message = Answer(Sub() Form1.Button1.PerformClick(), "OK"), 1)
+        Assert.Equal("Setting default lamp color to red ", message)
+        Assert.Equal("1", pressed.Sent)
+        Assert.Equal("Lamp Is ON", Form1.Label2.Text)
+        Assert.Equal("Color : Red", Form1.Label3.Text)
+        Assert.Contains("Lamp Became On ( and set to default color red )", pressed.Logged)
     End Sub
 
     <Fact>
@@ -33,6 +35,59 @@ Public Class JobTests
             Environment.SetEnvironmentVariable("TZ", Nothing)
             TimeZoneInfo.ClearCachedData()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersion()
+        For Each about As Action In {Sub() Form1.Button3.PerformClick(), Sub() Form1.ABOUTToolStripMenuItem.PerformClick()}
+            Assert.Equal("Quanto Dynamic Lamp (QDL) version 1.0 ", Answer(about, "OK"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub VoiceWordsOfTheGrammarChangeTheColour()
+        OnUi(Sub() Form1.CheckBox1.Checked = True)
+        Dim spoken = Lamp(Sub()
+                              Type("purple")
+                              Type("blue")
+                          End Sub, 1)
+        Assert.Equal("3", spoken.Sent)
+        Assert.Equal("Color : Blue ", Form1.Label3.Text)
+        Assert.Contains("Color Changed to blue on Day: ", spoken.Logged)
+    End Sub
+
+    <Fact>
+    Public Sub ColourPickerSendsTheChosenColour()
+        For Each pick As Action In {Sub() Click(Form1.PictureBox1), Sub() Form1.COLORPICKERToolStripMenuItem.PerformClick()}
+            OnUi(Sub() Form1.colordialog.Color = Color.FromArgb(255, 128, 0))
+            Assert.Equal("9255,128,0", Lamp(Sub() Answer(pick, "OK"), 10).Sent)
+            Assert.Equal("", Lamp(Sub() Answer(pick, "Cancel")).Sent)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RgbValueSendsTheTypedText()
+        Dim rgb As Action = Sub() Form1.RGBVALUEToolStripMenuItem.PerformClick()
+        Assert.Equal("910,20,30", Lamp(Sub() Answer(rgb, "OK", "10,20,30"), 9).Sent)
+        Assert.Equal("", Lamp(Sub() Answer(rgb, "OK", "")).Sent)
+    End Sub
+
+    <Fact>
+    Public Sub BrightnessGoesAsOneByteToARedGreenOrBlueLamp()
+        Dim brightness As Action = Sub() Form1.BRIGHTNESSToolStripMenuItem.PerformClick()
+        OnUi(Sub() Form1.CheckBox1.Checked = True)
+        For Each colour In {"red", "green", "blue"}
+            Lamp(Sub() Type(colour), 1)
+            Assert.Equal("7" & ChrW(200), Lamp(Sub() Answer(brightness, "OK", "200"), 2).Sent)
+        Next
+        Assert.Equal("", Lamp(Sub() Answer(brightness, "OK", "")).Sent)
+        Lamp(Sub() Type("white"), 1)
+        Assert.Equal("", Lamp(Sub() Answer(brightness, "OK", "200")).Sent)
+    End Sub
+
+    <Fact>
+    Public Sub FadeSendsItsCode()
+        Assert.Equal("5", Lamp(Sub() Form1.FADEToolStripMenuItem.PerformClick(), 1).Sent)
     End Sub
 
     <Fact>
@@ -73,5 +128,15 @@ Public Class JobTests
             Assert.True(IO.File.Exists(log))
             Assert.Contains("Lamp Became Off", Lamp(Sub() Form1.Button2.PerformClick(), 1).Logged)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub ComputerTimeShowsForm2UntilItCloses()
+        OnUi(Sub() Form1.COMPUTERTIMEToolStripMenuItem.PerformClick())
+        Dim form2 = Application.OpenForms.OfType(Of WindowsApplication1.Form2)().Single()
+        Assert.False(Form1.Visible)
+        Assert.True(form2.Visible)
+        OnUi(Sub() form2.Close())
+        Assert.True(Form1.Visible)
     End Sub
 End Class
