@@ -2,7 +2,7 @@
 ' of its own, with the words the tests type as its standard input, and reads back what the lamp
 ' stand-in (lamp.log, beside the tests) and the lamp log (ledlog.txt) received.
 Module Desk
-    Private ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
+    Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Private ReadOnly typed As New Concurrent.BlockingCollection(Of String)
     Public StartSent As String
     Public StartStatus As String

@@ -117,7 +117,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub OpeningAMissingLogMakesOneThatTakesTheNextEntry()
-        Dim log = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ledlog.txt")
+        Dim log = IO.Path.Combine(Folder, "ledlog.txt")
         For Each open As Action In {Sub() Click(Form1.PictureBox3), Sub() Form1.OpenToolStripMenuItem.PerformClick()}
             IO.File.Delete(log)
             Try

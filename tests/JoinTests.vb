@@ -10,7 +10,7 @@ Public Class JoinTests
     <Fact>
     Public Sub EmailLogMailsTheLogToTheTypedAddress()
         ' The mail server on this machine writes what it receives to mail.log beside the tests.
-        Dim mail = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "mail.log")
+        Dim mail = IO.Path.Combine(Folder, "mail.log")
         Dim entry = Lamp(Sub() Form1.Button2.PerformClick(), 1).Logged.Trim()
         Dim emailLog As Action = Sub() Form1.EmailLogToolStripMenuItem.PerformClick()
         Dim before = IO.File.ReadAllText(mail).Length
