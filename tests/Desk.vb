@@ -78,24 +78,30 @@ Module Desk
         Return If(IO.File.Exists(log), IO.File.ReadAllText(log), "")
     End Function
 
-    ' Presses on the UI thread and answers the modal dialog that opens as a user would: types the text,
-    ' if any, into its text box and presses the named button. Returns a message box's message.
+    ' Presses on the UI thread and answers each modal dialog that opens as a user would: types the
+    ' text, if any, into its text box and presses the named button. Returns the last message box's
+    ' message.
     Public Function Answer(press As Action, button As String, Optional typing As String = Nothing) As String
         Dim message As String = Nothing
+        Dim answered As Form = Nothing
         OnUi(Sub()
                  Dim timer As New Windows.Forms.Timer With {.Interval = 200}
                  AddHandler timer.Tick,
                      Sub()
                          Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.Modal)
-                         If dialog Is Nothing Then Return
-                         timer.Stop()
+                         If dialog Is Nothing OrElse dialog Is answered Then Return
+                         answered = dialog
                          message = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(dialog)
-                         If typing IsNot Nothing Then Find(Of TextBox)(dialog, Nothing).Text = typing
+                         Dim box = Find(Of TextBox)(dialog, Nothing)
+                         If typing IsNot Nothing AndAlso box IsNot Nothing Then box.Text = typing
                          Find(Of Button)(dialog, button).PerformClick()
                      End Sub
                  timer.Start()
-                 press()
-                 timer.Dispose()
+                 Try
+                     press()
+                 Finally
+                     timer.Dispose()
+                 End Try
              End Sub)
         Return message
     End Function

@@ -81,6 +81,7 @@ Public Class JobTests
             Assert.Equal("7" & ChrW(200), Lamp(Sub() Answer(brightness, "OK", "200"), 2).Sent)
         Next
         Assert.Equal("", Lamp(Sub() Answer(brightness, "OK", "")).Sent)
+        Assert.Equal("", Lamp(Sub() Answer(brightness, "OK", "300")).Sent)
         Lamp(Sub() Type("white"), 1)
         Assert.Equal("", Lamp(Sub() Answer(brightness, "OK", "200")).Sent)
     End Sub
@@ -96,7 +97,9 @@ Public Class JobTests
         Dim source = GetType(Random).GetField("t_threadRandom", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
         OnUi(Sub() source.SetValue(Nothing, New Random(11)))
         Dim seeds As New Random(11)
-        Dim red = New Random(seeds.Next()).Next(0, 256), blue = New Random(seeds.Next()).Next(0, 256), green = New Random(seeds.Next()).Next(0, 256)
+        Dim first As New Random(seeds.Next())
+        Dim second As New Random(first.Next()), third As New Random(first.Next())
+        Dim red = first.Next(0, 256), blue = second.Next(0, 256), green = third.Next(0, 256)
         Assert.Equal(red & " " & green & " " & blue, Answer(Sub() Form1.RANDOMCOLORToolStripMenuItem.PerformClick(), "OK"))
     End Sub
 
