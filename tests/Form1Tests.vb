@@ -1,5 +1,5 @@
-' One test a job of the first commit, through Form1 as the program starts it.
-Public Class JobTests
+' The buttons, menu entries and spoken words of Form1, as the program starts it.
+Public Class Form1Tests
 
     <Fact>
     Public Sub StartSwitchesTheLampOffAndSaysSo()
@@ -141,5 +141,43 @@ Public Class JobTests
         Assert.True(form2.Visible)
         OnUi(Sub() form2.Close())
         Assert.True(Form1.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub BlinkSwitchesARedLampOnAndOff()
+        Lamp(Sub() Answer(Sub() Form1.Button1.PerformClick(), "OK"), 1)
+        Assert.Equal("10", Lamp(Sub() Form1.BLINKToolStripMenuItem.PerformClick(), 2).Sent)
+    End Sub
+
+    <Fact>
+    Public Sub EmailLogMailsTheLogToTheTypedAddress()
+        ' The mail server on this machine writes what it receives to mail.log beside the tests.
+        Dim mail = IO.Path.Combine(Folder, "mail.log")
+        Dim entry = Lamp(Sub() Form1.Button2.PerformClick(), 1).Logged.Trim()
+        Dim emailLog As Action = Sub() Form1.EmailLogToolStripMenuItem.PerformClick()
+        Dim before = IO.File.ReadAllText(mail).Length
+        Answer(emailLog, "OK", "")
+        Assert.Equal(before, IO.File.ReadAllText(mail).Length)
+        Answer(emailLog, "OK", "owner@localhost")
+        Dim received = IO.File.ReadAllText(mail).Substring(before)
+        Assert.Contains("To: owner@localhost", received)
+        Assert.Contains(entry, received)
+    End Sub
+
+    <Fact>
+    Public Sub RecognitionFollowsSpeechModeOn()
+        OnUi(Sub() Form1.CheckBox1.Checked = False)
+        Assert.Equal("", Lamp(Sub() Type("green")).Sent)
+        OnUi(Sub() Form1.CheckBox1.Checked = True)
+        Assert.Equal("2", Lamp(Sub() Type("green"), 1).Sent)
+        OnUi(Sub() Form1.CheckBox1.Checked = False)
+        Assert.Equal("", Lamp(Sub() Type("green")).Sent)
+    End Sub
+
+    <Fact>
+    Public Sub VoiceOffSaysTheLampIsOff()
+        OnUi(Sub() Form1.CheckBox1.Checked = True)
+        Assert.Equal("0", Lamp(Sub() Type("off"), 1).Sent)
+        Assert.Equal("Lamp Is OFF", Form1.Label2.Text)
     End Sub
 End Class
